@@ -1,0 +1,65 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents num进货收入 As myNumericUpDown
+    Friend WithEvents lbl进货收入 As System.Windows.Forms.Label
+    Friend WithEvents num出货收入 As myNumericUpDown
+    Friend WithEvents lbl出货收入 As System.Windows.Forms.Label
+    Friend WithEvents num车站进货 As myNumericUpDown
+    Friend WithEvents lbl车站进货 As System.Windows.Forms.Label
+    Friend WithEvents num车站出货 As myNumericUpDown
+    Friend WithEvents lbl车站出货 As System.Windows.Forms.Label
+    Friend WithEvents num产量 As myNumericUpDown
+    Friend WithEvents lbl产量 As System.Windows.Forms.Label
+    Friend WithEvents chk到访 As myCheckBox
+    Friend WithEvents cbo尺寸 As myComboBox
+    Friend WithEvents lbl尺寸 As System.Windows.Forms.Label
+    Friend WithEvents cbo连接城市 As myComboBox
+    Friend WithEvents cbo所属公司 As myComboBox
+    Friend WithEvents txt车站名称 As System.Windows.Forms.TextBox
+    Friend WithEvents cbo对应车站 As myComboBox
+    Friend WithEvents lbl车站 As System.Windows.Forms.Label
+    Friend WithEvents lvw经营 As myListView
+    Friend WithEvents num去年赢利 As myNumericUpDown
+    Friend WithEvents lbl去年赢利 As System.Windows.Forms.Label
+    Friend WithEvents num赢利能力 As myNumericUpDown
+    Friend WithEvents lbl赢利能力 As System.Windows.Forms.Label
+    Friend WithEvents num投资额 As myNumericUpDown
+    Friend WithEvents lbl投资额 As System.Windows.Forms.Label
+    Friend WithEvents num出现年份 As myNumericUpDown
+    Friend WithEvents lbl出现年份 As System.Windows.Forms.Label
+    Friend WithEvents cbo拥有者 As myComboBox
+    Friend WithEvents lbl拥有者 As System.Windows.Forms.Label
+    Friend WithEvents cbo坐落地 As myComboBox
+    Friend WithEvents lbl坐落地 As System.Windows.Forms.Label
+    Friend WithEvents cbo产业建筑 As myComboBox
+    Friend WithEvents lbl产业建筑 As System.Windows.Forms.Label
+    Friend WithEvents tool7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents pnl9 As System.Windows.Forms.Panel
+    Friend WithEvents num铺设权价格 As myNumericUpDown
+    Friend WithEvents lbl铺设权价格 As System.Windows.Forms.Label
+    Friend WithEvents chk铺设权可买性 As myCheckBox
+    Friend WithEvents chk默认铺设权 As myCheckBox
+    Friend WithEvents num通行权价格 As myNumericUpDown
+    Friend WithEvents lbl通行权价格 As System.Windows.Forms.Label
+    Friend WithEvents chk通行权可买性 As myCheckBox
+    Friend WithEvents chk默认通行权 As myCheckBox
+    Friend WithEvents chk单买权利 As myCheckBox
+    Friend WithEvents chk边界可见 As myCheckBox
+    Friend WithEvents num默认声望 As myNumericUpDown
+    Friend WithEvents lbl默认声望 As System.Windows.Forms.Label
+    Friend WithEvents txt领土名称 As System.Windows.Forms.TextBox
+    Friend WithEvents ddbImp As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ddbExp As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ImpFromExe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImpFromCfg As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExpToCfg As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnl10 As System.Windows.Forms.Panel
+    Friend WithEvents cbo董事长肖像 As myComboBox
+    Friend WithEvents txt董事长描述 As System.Windows.Forms.TextBox
+    Friend WithEvents txt董事长名 As System.Windows.Forms.TextBox
+    Friend WithEvents cbo默认地图 As myComboBox
+    Friend WithEvents lbl默认地图 As System.Windows.Forms.Label
+    Friend WithEvents num投资产业 As myNumericUpDown
+
+End Class
