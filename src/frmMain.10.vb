@@ -200,10 +200,10 @@ Partial Class frmMain
                                     If(.类型 = 0, s城市尺寸(.城市尺寸), ""), _
                                     .繁荣程度, 数值(.奖金), 数值(.需求, 1), 数值(.供给, 1), 数值(.进货), 数值(.出货)}
                                     ' The literal array has 11 entries (0 to 10). Adding 48 gives
-                                    ' 0 to 58, and area values 1 to 48 go to columns 11 to 58.
+                                    ' 0 to 58, and 产业数 1 to 48 go to columns 11 to 58.
                                     ReDim Preserve lstq(UBound(lstq) + 48)
                                     For m = 1 To 48
-                                        lstq(m + 10) = 数值(.area(m))
+                                        lstq(m + 10) = 数值(.产业数(m))
                                     Next
                                     a(j - 1) = New ListViewItem(lstq)
                                     a(j - 1).Name = j
@@ -490,10 +490,10 @@ Partial Class frmMain
                                     ' amounts.
                                     a(k - 1) = New ListViewItem(New String() {k, _
                                                                   精简汉字(产业类型名(.产业)), 精简汉字(城市名(.坐落地)), .坐标.ToString, Bool(.废弃), 精简汉字(公司名(.拥有者)), 数值(.赢利能力), 数值(.去年赢利 * 1000), _
-                                        数值(.产量(0)), 数值(.需求(0)), 数值(.库存(0)), _
-                                        数值(.产量(1)), 数值(.需求(1)), 数值(.库存(1)), _
-                                        数值(.产量(2)), 数值(.需求(2)), 数值(.库存(2)), _
-                                        数值(.产量(3)), 数值(.需求(3)), 数值(.库存(3))})
+                                        数值(.产量(0)), 数值(.销量(0)), 数值(.库存(0)), _
+                                        数值(.产量(1)), 数值(.销量(1)), 数值(.库存(1)), _
+                                        数值(.产量(2)), 数值(.销量(2)), 数值(.库存(2)), _
+                                        数值(.产量(3)), 数值(.销量(3)), 数值(.库存(3))})
                                     a(k - 1).Name = k
                                 End With
                             Next
@@ -566,7 +566,7 @@ Partial Class frmMain
                             ' column m + 4.
                             ReDim Preserve sstr(UBound(sstr) + 4)
                             For m = 0 To 3
-                                sstr(m + 4) = 奖励(y.get奖励(m), y.奖励值(m))
+                                sstr(m + 4) = 奖励(y.奖励(m), y.奖励值(m))
                             Next
                             a(k) = New ListViewItem(sstr)
                             a(k).Name = k

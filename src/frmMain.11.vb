@@ -362,7 +362,7 @@ Partial Class frmMain
                         ' four rows follows that type's 产品 slot with the same index.
                         lvw经营.Items.Item(CStr(i)).SubItems(1).Text = 精简汉字(货物名(i产业类型(.产业).产品(i)))
                         lvw经营.Items.Item(CStr(i)).SubItems(2).Text = 数值(.产量(i))
-                        lvw经营.Items.Item(CStr(i)).SubItems(3).Text = 数值(.供给(i))
+                        lvw经营.Items.Item(CStr(i)).SubItems(3).Text = 数值(.销量(i))
                         lvw经营.Items.Item(CStr(i)).SubItems(4).Text = 数值(.库存(i))
                     Next
                     lvw经营.AutoResizeColumns()
@@ -499,9 +499,9 @@ Partial Class frmMain
                     num产业登场年份.Value = .登场年份
                     chk可收购.Checked = .可收购
                     For i As Integer = 0 To 3
-                        ' 支索 and 结束年份 are placed as they are; 供给 and both 加成 columns get 1
+                        ' 开始年份 and 结束年份 are placed as they are; 供给 and both 加成 columns get 1
                         ' decimal, and the two 原料 columns show shortened cargo names.
-                        lvw产业链.Items.Item(CStr(i)).SubItems(1).Text = .支索(i)
+                        lvw产业链.Items.Item(CStr(i)).SubItems(1).Text = .开始年份(i)
                         lvw产业链.Items.Item(CStr(i)).SubItems(2).Text = .结束年份(i)
                         lvw产业链.Items.Item(CStr(i)).SubItems(3).Text = Bool(.自产(i))
                         lvw产业链.Items.Item(CStr(i)).SubItems(4).Text = 精简汉字(货物名(.产品(i)))

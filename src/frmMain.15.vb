@@ -2,16 +2,6 @@ Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' One instance of each hosted editor serves every list and column. Each branch therefore sets
-    ''' every range, step, width and value it relies on, rather than trusting what an earlier popup
-    ''' left behind.
-    ''' </summary>
-    Private Property chk As ToolStripCheckBox
-    Private Property cbo As myToolStripComboBox
-    Private Property num As ToolStripNumericUpDown
-    Private Property txt As ToolStripTextBox
-
-    ''' <summary>
     ''' Builds a popup for the right-clicked cell. It reads the cell text, picks an editor by which
     ''' list raised the event, by column and sometimes by row, and sets that editor's range, step,
     ''' width and current value. It shows the menu at the click point only if some editor was added.
@@ -300,7 +290,7 @@ Partial Class frmMain
                         ' Finds the wagon behind the selected row. Starting from the train chosen
                         ' in lvw, it follows 下一车厢 links and counts only wagons whose type has 类型
                         ' 2, stopping when the count reaches the row index.
-                        Dim car As 车厢 = i车厢(i火车(lvw.SelectedItem).首节车厢), k As Int32 = -1
+                        Dim car As c车厢 = i车厢(i火车(lvw.SelectedItem).首节车厢), k As Int32 = -1
                         ' The loop advances before it tests, so the 首节车厢 itself is never counted;
                         ' for row 1 it stops at the second type-2 wagon after it. If no wagon
                         ' matches, car ends as the last wagon, the one whose 下一车厢 is 0.

@@ -360,7 +360,7 @@ Partial Friend Class frmMain
                                 ' give 800.
                                 Dim 全部债务 As Integer = 0
                                 For I As Decimal = 0 To num债券笔数.Value - 1
-                                    全部债务 += lvw债券.Items(I).SubItems(1).Text
+                                    全部债务 += lvw债券.Items(CStr(I)).SubItems(1).Text
                                 Next
                                 ' Debt is kept negative in the company record (800 is stored as
                                 ' -800) but shown positive in main column 34.

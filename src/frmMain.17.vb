@@ -11,7 +11,7 @@ Partial Friend Class frmMain
 
 #Region "Controls"
 
-    Friend WithEvents lvw As myListView, lvw货物 As myListView
+    Friend WithEvents lvw As myListView
 
 #End Region
 

@@ -1,4 +1,4 @@
-Partial Public Class frmMain
+Partial Friend Class frmMain
     Inherits System.Windows.Forms.Form
 
 #Region "世界 机车"

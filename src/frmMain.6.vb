@@ -8,6 +8,9 @@ Partial Class frmMain
     ''' import and export menu items act on and which cfg file enables import.
     ''' </summary>
     Friend SelectedObject%
+    Enum EID
+        董事长 = 10 : 经理 : 车站设施 : 机车 : 货物 : 车厢 : 产业类型 : 产业建筑类型
+    End Enum
 
     ''' <summary>
     ''' Writes defaults only when the INI file is missing, so existing settings are never

@@ -469,7 +469,7 @@ Partial Friend Class frmMain
                         For w = 0 To 17
                             ' Rows 0 to 17 show the result text that s成绩 gives for each stored
                             ' campaign value.
-                            lvw战役.Items(CStr(w)).SubItems(2).Text = s成绩(.Item(w))
+                            lvw战役.Items(CStr(w)).SubItems(2).Text = s成绩(.战役成绩(w))
                         Next
                         lvw战役.AutoResizeColumns()
                         ' A value of -1 means no current campaign, so the last combo item is

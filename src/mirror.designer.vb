@@ -102,3 +102,74 @@ Class ToolStripCheckBox : Inherits ToolStripControlHost
         RaiseEvent CheckedChanged(Me, e)
     End Sub
 End Class
+
+Class ToolStripNumericUpDown : Inherits ToolStripControlHost
+    Public Sub New()
+        MyBase.New(New myNumericUpDown())
+    End Sub
+    Public ReadOnly Property NumericUpDown As myNumericUpDown
+        Get
+            Return TryCast(Control, myNumericUpDown)
+        End Get
+    End Property
+    Public Property Maximum As Decimal
+        Get
+            Return NumericUpDown.Maximum
+        End Get
+        Set(ByVal v As Decimal)
+            NumericUpDown.Maximum = v
+        End Set
+    End Property
+    Public Property Minimum As Decimal
+        Get
+            Return NumericUpDown.Minimum
+        End Get
+        Set(ByVal v As Decimal)
+            NumericUpDown.Minimum = v
+        End Set
+    End Property
+    Public Property DecimalPlaces As Integer
+        Get
+            Return NumericUpDown.DecimalPlaces
+        End Get
+        Set(ByVal v As Integer)
+            NumericUpDown.DecimalPlaces = v
+        End Set
+    End Property
+    Public Property ThousandsSeparator As Boolean
+        Get
+            Return NumericUpDown.ThousandsSeparator
+        End Get
+        Set(ByVal v As Boolean)
+            NumericUpDown.ThousandsSeparator = v
+        End Set
+    End Property
+    Public Property Increment As Decimal
+        Get
+            Return NumericUpDown.Increment
+        End Get
+        Set(ByVal v As Decimal)
+            NumericUpDown.Increment = v
+        End Set
+    End Property
+    Public Property Value As Decimal
+        Get
+            Return NumericUpDown.Value
+        End Get
+        Set(ByVal v As Decimal)
+            NumericUpDown.Value = v
+        End Set
+    End Property
+    Protected Overrides Sub OnSubscribeControlEvents(ByVal c As Control)
+        MyBase.OnSubscribeControlEvents(c)
+        AddHandler NumericUpDown.ValueChanged, AddressOf OnValueChanged
+    End Sub
+    Protected Overrides Sub OnUnsubscribeControlEvents(ByVal c As Control)
+        MyBase.OnUnsubscribeControlEvents(c)
+        RemoveHandler NumericUpDown.ValueChanged, AddressOf OnValueChanged
+    End Sub
+    Public Event ValueChanged As EventHandler
+    Public Sub OnValueChanged(sender As Object, e As EventArgs)
+        RaiseEvent ValueChanged(Me, e)
+    End Sub
+End Class

@@ -10,6 +10,12 @@ Namespace Global.RT2_Editor : Friend Class myListView : Inherits ListView
     ''' </summary>
     Friend SelectedCol As Integer, SelectedItem As Integer
     ''' <summary>
+    ''' A column width of -2 sizes the column to its header text.
+    ''' </summary>
+    Enum ColHeaderAutoResize
+        HeaderSize = -2
+    End Enum
+    ''' <summary>
     ''' Double buffering lets the bulk width changes and re-sorts below repaint without flicker.
     ''' </summary>
     Public Sub New()
