@@ -18,13 +18,13 @@ Partial Friend Class frmMain
 
 #Region "Form按键事件"
 
-    Private Sub frm_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub frm_MouseEnter(sender As Object, e As EventArgs) Handles MyBase.MouseEnter
         If Not Me.ContainsFocus Then Me.Focus()
     End Sub
 #End Region
 
 #Region "Form显示后初始化"
-    Private Sub frm_Load(sender As Form, e As EventArgs)
+    Private Sub frm_Load(sender As Form, e As EventArgs) Handles MyBase.Load
         Me.InitializeLvw()
         Me.chk = New ToolStripCheckBox
         Me.cbo = New myToolStripComboBox

@@ -32,11 +32,11 @@ Partial Class frmMain
             writeinistring("上次使用", "对象", -1)
         End If
     End Sub
-    Private Sub frm_FormClosing(sender As Form, e As FormClosingEventArgs)
+    Private Sub frm_FormClosing(sender As Form, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Releases the game handle on close; game may already be 0 if no valid exe was found.
         CloseHandle(game)
     End Sub
-    Private Sub mnu_Click(sender As System.Windows.Forms.ToolStripMenuItem, e As EventArgs)
+    Private Sub mnu_Click(sender As System.Windows.Forms.ToolStripMenuItem, e As EventArgs) Handles mnuConfig.Click, mnuExit.Click, mnuAbout.Click
         ' Select Case True picks the branch whose sender reference matches, so one handler serves
         ' all three menu items.
         Select Case True
@@ -60,7 +60,7 @@ Partial Class frmMain
             Case Else : ver0.PerformClick()
         End Select
     End Sub
-    Private Sub ddbVer_DropDownItemClicked(sender As System.Windows.Forms.ToolStripDropDownButton, e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub ddbVer_DropDownItemClicked(sender As System.Windows.Forms.ToolStripDropDownButton, e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ddbVer.DropDownItemClicked
         ' Keeps exactly one version item checked and shows its text on the drop-down button.
         For Each item As ToolStripMenuItem In sender.DropDownItems
             If item Is e.ClickedItem Then
@@ -92,7 +92,7 @@ Partial Class frmMain
             lvw.Items.Clear()
         End If
     End Sub
-    Private Sub btn_Click(sender As System.Windows.Forms.ToolStripButton, e As EventArgs)
+    Private Sub btn_Click(sender As System.Windows.Forms.ToolStripButton, e As EventArgs) Handles btnExe.Click
         If sender Is btnExe Then
             Dim ofd As New OpenFileDialog
             With ofd
