@@ -26,8 +26,10 @@ Partial Friend Class frmMain
                 '自动读取基本设定、董事长、经理、奖励
                 i基本 = New c基本
                 ' Preset values from the configuration file are applied right after the new c基本
-                ' exists and before any name list is rebuilt.
+                ' exists and before any name list is rebuilt; the locomotive and car-type imports
+                ' need those tables' records read first.
                 If getiniint("偏好", "自动载入预设文件") Then
+                    c机车.ReadAll() : c车厢类型.ReadAll()
                     ImpAllFromCfg()
                 End If
                 '董事长
