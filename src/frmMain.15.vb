@@ -6,7 +6,7 @@ Partial Class frmMain
     ''' list raised the event, by column and sometimes by row, and sets that editor's range, step,
     ''' width and current value. It shows the menu at the click point only if some editor was added.
     ''' </summary>
-    Private Sub lvw_RightMouseUp(ByVal sender As myListView, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvw玩家.RightMouseUp, lvw公司.RightMouseUp, lvw战役.RightMouseUp, lvw持股.RightMouseUp, lvw债券.RightMouseUp, lvw领土.RightMouseUp, lvw产业.RightMouseUp, lvw货物.RightMouseUp, lvw设施.RightMouseUp, lvw经营.RightMouseUp, lvw奖励.RightMouseUp, lvw经理奖励.RightMouseUp, lvw产业链.RightMouseUp
+    Private Sub lvw_RightMouseUp(ByVal sender As myListView, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvw玩家.RightMouseUp, lvw公司.RightMouseUp, lvw战役.RightMouseUp, lvw持股.RightMouseUp, lvw债券.RightMouseUp, lvw领土.RightMouseUp, lvw产业.RightMouseUp, lvw货物.RightMouseUp, lvw设施.RightMouseUp, lvw经营.RightMouseUp, lvw奖励.RightMouseUp, lvw经理奖励.RightMouseUp, lvw产业链.RightMouseUp, lvw一般限制.RightMouseUp, lvw特殊限制.RightMouseUp, lvw强盗.RightMouseUp
         ' Nothing is edited while game is 0, so the handler returns before the menu is touched.
         If game = 0 Then Exit Sub
         With sender
@@ -525,6 +525,9 @@ Partial Class frmMain
             End If
             ' The popup opens at the click point relative to the clicked list, and only when a
             ' branch added an editor. Columns with no editor therefore show nothing.
+            ' The editors read the list from Tag: under Mono, Show(control, point) leaves
+            ' SourceControl empty.
+            cms.Tag = sender
             If cms.Items.Count > 0 Then cms.Show(sender, e.Location)
         End With
     End Sub

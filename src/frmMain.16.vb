@@ -15,7 +15,7 @@ Partial Friend Class frmMain
         ' Only a change made while the editor has focus is written back, so setting the check box
         ' without focus leaves the data untouched; the other three handlers use the same guard.
         If sender.Focused Then
-            Dim Ctrl As myListView = cms.SourceControl
+            Dim Ctrl As myListView = cms.Tag
             Dim KeyItem As Integer = lvw.SelectedItem
 
             With Ctrl
@@ -119,7 +119,7 @@ Partial Friend Class frmMain
     ''' </summary>
     Private Sub cbo_SelectedIndexChanged(ByVal sender As myToolStripComboBox, ByVal e As EventArgs)
         If sender.Focused Then
-            Dim Ctrl As myListView = cms.SourceControl
+            Dim Ctrl As myListView = cms.Tag
             Dim KeyItem As Integer = lvw.SelectedItem
 
             With Ctrl
@@ -270,7 +270,7 @@ Partial Friend Class frmMain
     ''' </summary>
     Private Sub num_ValueChanged(ByVal sender As ToolStripNumericUpDown, ByVal e As EventArgs)
         If sender.Focused Then
-            Dim Ctrl As myListView = cms.SourceControl
+            Dim Ctrl As myListView = cms.Tag
             Dim KeyItem As Integer = lvw.SelectedItem
 
             With Ctrl
@@ -496,7 +496,7 @@ Partial Friend Class frmMain
     ''' </summary>
     Private Sub txt_TextChanged(ByVal sender As ToolStripTextBox, ByVal e As EventArgs)
         If sender.Focused Then
-            Dim Ctrl As myListView = cms.SourceControl
+            Dim Ctrl As myListView = cms.Tag
             Dim KeyItem As Integer = lvw.SelectedItem
 
             With Ctrl

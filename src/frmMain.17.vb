@@ -141,14 +141,11 @@ Partial Friend Class frmMain
         cbo基本_SelectedIndexChanged(DirectCast(sender, myComboBox), e)
     End Sub
 
-    Private Sub chk基本Events(sender As Object, e As EventArgs) Handles chk沙盒模式.CheckedChanged
+    Private Sub chk基本Events(sender As Object, e As EventArgs) Handles chk沙盒模式.CheckedChanged, chk战役地图.CheckedChanged, chk可铺设全部铁轨.CheckedChanged, chk车站设施无视年代.CheckedChanged, chk可购买全部机车.CheckedChanged, chk机车速度翻倍.CheckedChanged, chk产业建筑供给增加.CheckedChanged
         chk基本_CheckedChanged(DirectCast(sender, myCheckBox), e)
     End Sub
 
-    ''' <summary>
-    ''' Only general3 is routed here.
-    ''' </summary>
-    Private Sub toolGeneralEvents(sender As Object, e As EventArgs) Handles general3.Click
+    Private Sub toolGeneralEvents(sender As Object, e As EventArgs) Handles general0.Click, general1.Click, general2.Click, general3.Click
         toolGeneral_Clicked(DirectCast(sender, ToolStripButton), e)
     End Sub
 

@@ -229,7 +229,7 @@ Partial Friend Class frmMain
     End Sub
 
     '主类别
-    Private Sub toolCategory_Clicked(ByVal sender As ToolStripButton, ByVal e As EventArgs)
+    Private Sub toolCategory_Clicked(ByVal sender As ToolStripButton, ByVal e As EventArgs) Handles category0.Click, category1.Click
         Dim TSB As ToolStripButton
         ' Only buttons category0 and category1 take part. The sender is checked and the other
         ' unchecked, like a radio group, and the chosen index is saved to the ini before the

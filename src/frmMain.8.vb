@@ -165,7 +165,7 @@ Partial Friend Class frmMain
     ''' <summary>
     ''' Copies the description text into i基本.地图描述 on user edits only.
     ''' </summary>
-    Private Sub txt基本_TextChanged(sender As TextBox, e As EventArgs)
+    Private Sub txt基本_TextChanged(sender As TextBox, e As EventArgs) Handles txt描述.TextChanged
         If game <> IntPtr.Zero Then
             With sender
                 If .Focused Then

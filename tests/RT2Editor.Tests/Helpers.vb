@@ -2,6 +2,7 @@ Imports System.Diagnostics
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 Imports System.Threading
+Imports System.Windows.Forms
 Imports RT2_Editor
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -102,4 +103,33 @@ Friend Module Editor
         Global.RT2_Editor.My.MyProject.Forms.frmMain = Nothing
         myModule.game = IntPtr.Zero
     End Sub
+End Module
+
+''' <summary>What a user's hand does: focus a control, right-click a list cell.</summary>
+Friend Module User
+    ''' <summary>Gives c the focus, as the user's click on it would, then runs the edit.</summary>
+    Sub Edit(c As Control, change As Action)
+        c.FindForm()?.Activate()
+        c.Focus()
+        change()
+    End Sub
+    Sub Edit(c As ToolStripItem, change As Action)
+        Edit(DirectCast(c, ToolStripControlHost).Control, change)
+    End Sub
+
+    ''' <summary>
+    ''' Selects the row named key, then presses and releases the right button over its column col,
+    ''' through the list's own mouse handlers; returns the editor the popup then holds.
+    ''' </summary>
+    Function RightClick(l As myListView, key As String, col As Integer) As ToolStripItem
+        Dim item = l.Items(key)
+        item.Selected = True
+        Dim r = item.SubItems(col).Bounds
+        Dim args As New MouseEventArgs(MouseButtons.Right, 1, r.Left + 2, r.Top + r.Height \ 2, 0)
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        l.GetType().GetMethod("OnMouseDown", flags).Invoke(l, {args})
+        l.GetType().GetMethod("OnMouseUp", flags).Invoke(l, {args})
+        Dim cms = DirectCast(l.FindForm(), frmMain).cms
+        Return If(cms.Items.Count > 0, cms.Items(0), Nothing)
+    End Function
 End Module
