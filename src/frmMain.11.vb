@@ -5,7 +5,7 @@ Partial Class frmMain
     ''' Refits every column of lvw to its current contents and returns keyboard focus to it whenever
     ''' the tab selection changes, so arrow keys keep moving through the item list.
     ''' </summary>
-    Private Sub tab_SelectedIndexChanged(ByVal sender As TabControl, ByVal e As System.EventArgs)
+    Private Sub tab_SelectedIndexChanged(ByVal sender As TabControl, ByVal e As System.EventArgs) Handles tab.SelectedIndexChanged
         With lvw
             .AutoResizeColumns()
             .Focus()
@@ -56,14 +56,14 @@ Partial Class frmMain
     ''' A selection change in lvw refreshes both the address label and the edit panel through the
     ''' same call.
     ''' </summary>
-    Private Sub lvw_ItemSelected(ByVal sender As myListView, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs)
+    Private Sub lvw_ItemSelected(ByVal sender As myListView, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles lvw.ItemSelected
         GetObjectAddr()
     End Sub
     ''' <summary>
     ''' Clicking the focused item also goes through GetObjectAddr, so the address and editor are
     ''' refreshed then too, not only when the selection changes.
     ''' </summary>
-    Private Sub lvw_MouseDownOnFocusedItem(ByVal sender As myListView, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub lvw_MouseDownOnFocusedItem(ByVal sender As myListView, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvw.MouseDownOnFocusedItem
         GetObjectAddr()
     End Sub
     '显示对象首地址于状态栏

@@ -292,9 +292,9 @@ Partial Friend Class frmMain
                         lvw.Items(i).SubItems(5).Text = s动力(.SelectedIndex)
                     ElseIf sender Is cbo储存设施 Then
                         i货物(i).储存设施 = .Value
-                        ' A storage value of 0 leaves column 4 blank; any other value shows that
+                        ' A storage value of 0 leaves column 5 blank; any other value shows that
                         ' facility's name.
-                        lvw.Items(i).SubItems(4).Text = If(.Value = 0, "", 精简汉字(车站设施名(.Value)))
+                        lvw.Items(i).SubItems(5).Text = If(.Value = 0, "", 精简汉字(车站设施名(.Value)))
                         lvw.AutoResizeColumns()
                     End If
                 End If

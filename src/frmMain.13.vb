@@ -355,34 +355,34 @@ Partial Friend Class frmMain
                     lvw.AutoResizeColumns()
                 ElseIf sender Is num货物登场年份 Then
                     i货物(selnum).登场年份 = .Value
-                    lvw.FocusedItem.SubItems(2).Text = .Value
+                    lvw.FocusedItem.SubItems(3).Text = .Value
                 ElseIf sender Is num城市拒收年份 Then
                     If Not (.Value < 1 OrElse .Value > 1799) Then
                         .Value = 1800
                     End If
                     i货物(selnum).城市拒收年份 = .Value
-                    lvw.FocusedItem.SubItems(3).Text = .Value & "/" & i货物(selnum).城镇拒收年份
+                    lvw.FocusedItem.SubItems(4).Text = .Value & "/" & i货物(selnum).城镇拒收年份
                     lvw.AutoResizeColumns()
                 ElseIf sender Is num城镇拒收年份 Then
                     If Not (.Value < 1 OrElse .Value > 1799) Then
                         .Value = 1800
                     End If
                     i货物(selnum).城镇拒收年份 = .Value
-                    lvw.FocusedItem.SubItems(3).Text = i货物(selnum).城市拒收年份 & "/" & .Value
+                    lvw.FocusedItem.SubItems(4).Text = i货物(selnum).城市拒收年份 & "/" & .Value
                     lvw.AutoResizeColumns()
                 ElseIf sender Is num货物价值 Then
                     i货物(selnum).价值 = .Value
-                    lvw.FocusedItem.SubItems(5).Text = 数值(.Value, 0, False)
+                    lvw.FocusedItem.SubItems(6).Text = 数值(.Value, 0, False)
                     lvw.AutoResizeColumns()
                 ElseIf sender Is num交付时限 Then
                     i货物(selnum).交付时限 = .Value
-                    lvw.FocusedItem.SubItems(6).Text = 数值(.Value, 0, False)
+                    lvw.FocusedItem.SubItems(7).Text = 数值(.Value, 0, False)
                 ElseIf sender Is num运输损耗 Then
                     i货物(selnum).运输损耗 = .Value
-                    lvw.FocusedItem.SubItems(7).Text = 数值(.Value, 2, False)
+                    lvw.FocusedItem.SubItems(8).Text = 数值(.Value, 2, False)
                 ElseIf sender Is num每住宅需求 Then
                     i货物(selnum).每住宅需求 = .Value
-                    lvw.FocusedItem.SubItems(8).Text = 数值(.Value, 2, False)
+                    lvw.FocusedItem.SubItems(9).Text = 数值(.Value, 2, False)
                 ElseIf sender Is num车厢登场年份 Then
                     i车厢类型(selnum).登场年份 = .Value
                     lvw.FocusedItem.SubItems(4).Text = .Value

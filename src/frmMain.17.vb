@@ -149,15 +149,15 @@ Partial Friend Class frmMain
         toolGeneral_Clicked(DirectCast(sender, ToolStripButton), e)
     End Sub
 
-    Private Sub chk编辑Events(sender As Object, e As EventArgs) Handles chk可换.CheckedChanged, chk真人.CheckedChanged, chk电脑.CheckedChanged, chk备选.CheckedChanged
+    Private Sub chk编辑Events(sender As Object, e As EventArgs) Handles chk可换.CheckedChanged, chk真人.CheckedChanged, chk电脑.CheckedChanged, chk备选.CheckedChanged, chk董事长登场.CheckedChanged, chk经理登场.CheckedChanged, chk设施登场.CheckedChanged
         chk编辑_ValueChanged(DirectCast(sender, myCheckBox), e)
     End Sub
 
-    Private Sub cbo编辑Events(sender As Object, e As EventArgs) Handles cbo原型.SelectedIndexChanged, cbo任职公司.SelectedIndexChanged, cbo肖像.SelectedIndexChanged, cbo董事长.SelectedIndexChanged, cbo标识.SelectedIndexChanged, cbo应聘Ⅱ.SelectedIndexChanged, cbo应聘Ⅰ.SelectedIndexChanged, cbo经理.SelectedIndexChanged
+    Private Sub cbo编辑Events(sender As Object, e As EventArgs) Handles cbo原型.SelectedIndexChanged, cbo任职公司.SelectedIndexChanged, cbo肖像.SelectedIndexChanged, cbo董事长.SelectedIndexChanged, cbo标识.SelectedIndexChanged, cbo应聘Ⅱ.SelectedIndexChanged, cbo应聘Ⅰ.SelectedIndexChanged, cbo经理.SelectedIndexChanged, cbo董事长肖像.SelectedIndexChanged, cbo默认地图.SelectedIndexChanged, cbo经理肖像.SelectedIndexChanged
         cbo编辑_ValueChanged(DirectCast(sender, myComboBox), e)
     End Sub
 
-    Private Sub num编辑Events(sender As Object, e As EventArgs) Handles num玩家现金.ValueChanged, num声望.ValueChanged, num薪水.ValueChanged, num创建年份.ValueChanged, num口碑.ValueChanged, num货物运载.ValueChanged, num单轨数量.ValueChanged, num运载里程.ValueChanged, num双轨数量.ValueChanged
+    Private Sub num编辑Events(sender As Object, e As EventArgs) Handles num玩家现金.ValueChanged, num声望.ValueChanged, num薪水.ValueChanged, num创建年份.ValueChanged, num口碑.ValueChanged, num货物运载.ValueChanged, num单轨数量.ValueChanged, num运载里程.ValueChanged, num双轨数量.ValueChanged, num开设公司.ValueChanged, num买空股票.ValueChanged, num卖空股票.ValueChanged, num战略持股.ValueChanged, num发行债券.ValueChanged, num扩张版图.ValueChanged, num投资产业.ValueChanged, num经理薪水.ValueChanged, num设施价格.ValueChanged, num设施登场年份.ValueChanged, num设施淘汰年份.ValueChanged
         num编辑_ValueChanged(DirectCast(sender, myNumericUpDown), e)
     End Sub
 

@@ -125,7 +125,7 @@ Partial Class frmMain
     ''' Rechecks the cfg file each time the import menu opens, so a file exported moments earlier
     ''' enables import without a restart; categories with no cfg file disable it.
     ''' </summary>
-    Private Sub ddb_DropDownOpening(sender As System.Windows.Forms.ToolStripDropDownButton, e As EventArgs)
+    Private Sub ddb_DropDownOpening(sender As System.Windows.Forms.ToolStripDropDownButton, e As EventArgs) Handles ddbImp.DropDownOpening
         If sender Is ddbImp Then
             Select Case SelectedObject
                 Case EID.董事长 : ImpFromCfg.Enabled = File.Exists(cfg董事长)
@@ -146,7 +146,7 @@ Partial Class frmMain
     ''' and then rewrites the list rows. Row i is taken to be element i of the array, so the list
     ''' must already hold those rows in the same order.
     ''' </summary>
-    Private Sub ddi_Click(sender As ToolStripMenuItem, e As EventArgs)
+    Private Sub ddi_Click(sender As ToolStripMenuItem, e As EventArgs) Handles ExpToCfg.Click, ImpFromCfg.Click, ImpFromExe.Click
         Select Case SelectedObject
             Case EID.董事长
                 If sender Is ExpToCfg Then

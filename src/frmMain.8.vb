@@ -183,7 +183,7 @@ Partial Friend Class frmMain
     ''' Exactly one of the 18 buttons stays checked, and the clicked index is saved to the ini
     ''' section "上次使用" under "对象", so it can be read back later.
     ''' </summary>
-    Private Sub toolObject_Clicked(sender As ToolStripButton, e As System.EventArgs)
+    Private Sub toolObject_Clicked(sender As ToolStripButton, e As System.EventArgs) Handles tool0.Click, tool1.Click, tool2.Click, tool3.Click, tool4.Click, tool5.Click, tool6.Click, tool7.Click, tool8.Click, tool9.Click, tool10.Click, tool11.Click, tool12.Click, tool13.Click, tool14.Click, tool15.Click, tool16.Click, tool17.Click
         Dim objtool As ToolStripButton
         For i As Integer = 0 To 17
             objtool = TryCast(toolObject.Items("tool" & i), ToolStripButton)
