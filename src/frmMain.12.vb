@@ -17,8 +17,8 @@ Partial Friend Class frmMain
             ' the sender, so the list rows must line up one to one with that array's entries.
             Dim i As Integer = lvw.SelectedItem
             ' Player, station, train, territory and the i基本 appearance flags are written only
-            ' while i基本.模式载入 is False; the second block below runs whatever that flag holds.
-            If i基本.模式载入 = False Then
+            ' while i基本.模式载入 is True; the second block below runs whatever that flag holds.
+            If i基本.模式载入 Then
                 With sender
                     If .Focused Then
                         If sender Is chk备选 Then
@@ -88,7 +88,7 @@ Partial Friend Class frmMain
                     End If
                 End With
             End If
-            ' These fields are written even when 模式载入 is True; only the game and focus checks
+            ' These fields are written whatever 模式载入 holds; only the game and focus checks
             ' apply.
             With sender
                 If .Focused Then
@@ -121,7 +121,7 @@ Partial Friend Class frmMain
     Private Sub cbo编辑_ValueChanged(ByVal sender As myComboBox, ByVal e As EventArgs)
         If game <> 0 Then
             Dim i As Integer = lvw.SelectedItem
-            If i基本.模式载入 = False Then
+            If i基本.模式载入 Then
                 With sender
                     If .Focused Then
                         If sender Is cbo肖像 Then

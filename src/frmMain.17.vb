@@ -149,22 +149,22 @@ Partial Friend Class frmMain
         toolGeneral_Clicked(DirectCast(sender, ToolStripButton), e)
     End Sub
 
-    Private Sub chk编辑Events(sender As Object, e As EventArgs) Handles chk可换.CheckedChanged, chk真人.CheckedChanged, chk电脑.CheckedChanged, chk备选.CheckedChanged, chk董事长登场.CheckedChanged, chk经理登场.CheckedChanged, chk设施登场.CheckedChanged
+    Private Sub chk编辑Events(sender As Object, e As EventArgs) Handles chk可换.CheckedChanged, chk真人.CheckedChanged, chk电脑.CheckedChanged, chk备选.CheckedChanged, chk董事长登场.CheckedChanged, chk经理登场.CheckedChanged, chk设施登场.CheckedChanged, chk到访.CheckedChanged, chk被劫.CheckedChanged, chk没电.CheckedChanged, chk撞毁.CheckedChanged, chk故障.CheckedChanged, chk边界可见.CheckedChanged, chk单买权利.CheckedChanged, chk默认通行权.CheckedChanged, chk通行权可买性.CheckedChanged, chk默认铺设权.CheckedChanged, chk铺设权可买性.CheckedChanged
         chk编辑_ValueChanged(DirectCast(sender, myCheckBox), e)
     End Sub
 
-    Private Sub cbo编辑Events(sender As Object, e As EventArgs) Handles cbo原型.SelectedIndexChanged, cbo任职公司.SelectedIndexChanged, cbo肖像.SelectedIndexChanged, cbo董事长.SelectedIndexChanged, cbo标识.SelectedIndexChanged, cbo应聘Ⅱ.SelectedIndexChanged, cbo应聘Ⅰ.SelectedIndexChanged, cbo经理.SelectedIndexChanged, cbo董事长肖像.SelectedIndexChanged, cbo默认地图.SelectedIndexChanged, cbo经理肖像.SelectedIndexChanged
+    Private Sub cbo编辑Events(sender As Object, e As EventArgs) Handles cbo原型.SelectedIndexChanged, cbo任职公司.SelectedIndexChanged, cbo肖像.SelectedIndexChanged, cbo董事长.SelectedIndexChanged, cbo标识.SelectedIndexChanged, cbo应聘Ⅱ.SelectedIndexChanged, cbo应聘Ⅰ.SelectedIndexChanged, cbo经理.SelectedIndexChanged, cbo董事长肖像.SelectedIndexChanged, cbo默认地图.SelectedIndexChanged, cbo经理肖像.SelectedIndexChanged, cbo类型.SelectedIndexChanged, cbo城市尺寸.SelectedIndexChanged, cbo建筑风格.SelectedIndexChanged, cbo建造密度.SelectedIndexChanged, cbo所属公司.SelectedIndexChanged, cbo机车.SelectedIndexChanged, cbo火车所属公司.SelectedIndexChanged, cbo始发站.SelectedIndexChanged, cbo资源.SelectedIndexChanged, cbo产业建筑.SelectedIndexChanged, cbo拥有者.SelectedIndexChanged, cbo火车车厢类型.SelectedIndexChanged
         cbo编辑_ValueChanged(DirectCast(sender, myComboBox), e)
     End Sub
 
-    Private Sub num编辑Events(sender As Object, e As EventArgs) Handles num玩家现金.ValueChanged, num声望.ValueChanged, num薪水.ValueChanged, num创建年份.ValueChanged, num口碑.ValueChanged, num货物运载.ValueChanged, num单轨数量.ValueChanged, num运载里程.ValueChanged, num双轨数量.ValueChanged, num开设公司.ValueChanged, num买空股票.ValueChanged, num卖空股票.ValueChanged, num战略持股.ValueChanged, num发行债券.ValueChanged, num扩张版图.ValueChanged, num投资产业.ValueChanged, num经理薪水.ValueChanged, num设施价格.ValueChanged, num设施登场年份.ValueChanged, num设施淘汰年份.ValueChanged
+    Private Sub num编辑Events(sender As Object, e As EventArgs) Handles num玩家现金.ValueChanged, num声望.ValueChanged, num薪水.ValueChanged, num创建年份.ValueChanged, num口碑.ValueChanged, num货物运载.ValueChanged, num单轨数量.ValueChanged, num运载里程.ValueChanged, num双轨数量.ValueChanged, num开设公司.ValueChanged, num买空股票.ValueChanged, num卖空股票.ValueChanged, num战略持股.ValueChanged, num发行债券.ValueChanged, num扩张版图.ValueChanged, num投资产业.ValueChanged, num经理薪水.ValueChanged, num设施价格.ValueChanged, num设施登场年份.ValueChanged, num设施淘汰年份.ValueChanged, num产业利润.ValueChanged, num产业投资.ValueChanged, num产量.ValueChanged, num债券笔数.ValueChanged, num公众声望.ValueChanged, num出现年份.ValueChanged, num出货.ValueChanged, num出货收入.ValueChanged, num利息.ValueChanged, num去年赢利.ValueChanged, num土地权.ValueChanged, num奖金.ValueChanged, num客运收入.ValueChanged, num工资.ValueChanged, num平均速度.ValueChanged, num建筑物.ValueChanged, num总股数.ValueChanged, num投资额.ValueChanged, num收入.ValueChanged, num机车保养.ValueChanged, num杂项支出.ValueChanged, num杂项收入.ValueChanged, num每股红利.ValueChanged, num水.ValueChanged, num沙.ValueChanged, num油.ValueChanged, num油门.ValueChanged, num火车.ValueChanged, num火车机车保养.ValueChanged, num火车燃料费用.ValueChanged, num火车车厢保养.ValueChanged, num燃料费用.ValueChanged, num现金.ValueChanged, num管理费用.ValueChanged, num繁荣程度.ValueChanged, num股票价值.ValueChanged, num股票价格.ValueChanged, num货运收入.ValueChanged, num购置年份.ValueChanged, num赢利能力.ValueChanged, num车厢保养.ValueChanged, num车站出货.ValueChanged, num车站收入.ValueChanged, num车站进货.ValueChanged, num进货.ValueChanged, num进货收入.ValueChanged, num通行权价格.ValueChanged, num速度.ValueChanged, num铁路.ValueChanged, num铁路保养.ValueChanged, num铺设权价格.ValueChanged, num默认声望.ValueChanged
         num编辑_ValueChanged(DirectCast(sender, myNumericUpDown), e)
     End Sub
 
     ''' <summary>
     ''' Plain TextBox, unlike the custom control types used by the other routers.
     ''' </summary>
-    Private Sub txt编辑Events(sender As Object, e As EventArgs) Handles txt姓名.TextChanged, txt玩家描述.TextChanged, txt公司名称.TextChanged
+    Private Sub txt编辑Events(sender As Object, e As EventArgs) Handles txt姓名.TextChanged, txt玩家描述.TextChanged, txt公司名称.TextChanged, txt城市名称.TextChanged, txt车站名称.TextChanged, txt火车名称.TextChanged, txt领土名称.TextChanged
         txt编辑_TextChanged(DirectCast(sender, TextBox), e)
     End Sub
 
