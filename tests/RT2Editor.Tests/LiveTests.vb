@@ -2,10 +2,10 @@ Imports RT2_Editor
 
 ''' <summary>The live tools 0 to 4: players, companies, cities, stations, trains.</summary>
 Public Class LiveTests
-    Private Shared Sub WithTool(n As Integer, check As Action(Of frmMain))
-        FixedTableTests.WithTool(LiveImage.Make(), n, check, "编辑模式")
+    Friend Shared Sub WithTool(n As Integer, check As Action(Of frmMain), Optional img As GameImage = Nothing)
+        FixedTableTests.WithTool(If(img, LiveImage.Make()), n, check, "编辑模式")
     End Sub
-    Private Shared Function Cell(f As frmMain, row As Integer, col As Integer) As String
+    Friend Shared Function Cell(f As frmMain, row As Integer, col As Integer) As String
         Return FixedTableTests.Cell(f, row, col)
     End Function
 

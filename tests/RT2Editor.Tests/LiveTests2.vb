@@ -2,16 +2,11 @@ Imports RT2_Editor
 
 ''' <summary>The live tools 5 to 9: cars, buildings, supply groups, resources, territories.</summary>
 Public Class LiveTests2
-    Private Shared Sub WithTool(img As GameImage, n As Integer, check As Action(Of frmMain))
-        FixedTableTests.WithTool(img, n, check, "编辑模式")
-    End Sub
-    Private Shared Function Cell(f As frmMain, row As Integer, col As Integer) As String
-        Return FixedTableTests.Cell(f, row, col)
-    End Function
+    Private Shared ReadOnly Cell As Func(Of frmMain, Integer, Integer, String) = AddressOf LiveTests.Cell
 
     <Fact>
     Sub CarsListAndLoadAResource()
-        WithTool(LiveImage.Make(), 5, Sub(f)
+        LiveTests.WithTool(5, Sub(f)
                                           Assert.Equal("#1", Cell(f, 2, 4))
                                           Assert.Equal("#2", Cell(f, 4, 4))
                                           FixedTableTests.Pick(f, 4)
@@ -33,7 +28,7 @@ Public Class LiveTests2
         img.Put(Building + BuildingSize + 6, 3)
         ' Building 2 is station 2's own building.
         img.PutShort(Building + BuildingSize * 2 + 8, 2)
-        WithTool(img, 6, Sub(f)
+        LiveTests.WithTool(6, Sub(f)
                              Assert.Equal("公司2", f.cbo拥有者.Items(2).ToString().Substring(3))
                              FixedTableTests.Pick(f, 2)
                              User.Edit(f.cbo拥有者, Sub() f.cbo拥有者.Value = 1)
@@ -50,35 +45,35 @@ Public Class LiveTests2
                              Assert.NotNull(refusal)
                              Assert.Equal(3, f.cbo产业建筑.Value)
                              Assert.Equal(3, mWin32.ReadMemoryByte(Building + BuildingSize + 6))
-                         End Sub)
+                         End Sub, img)
     End Sub
 
     <Fact>
     Sub SupplyGroupsListTheirNumberAndBuilding()
         Dim img = LiveImage.Make()
         img.PutShort(Group + 8, 9) : img.PutShort(Group + 8 + 2, 2)
-        WithTool(img, 7, Sub(f)
+        LiveTests.WithTool(7, Sub(f)
                              Assert.Equal("#7", Cell(f, 1, 1))
                              Assert.StartsWith("#1：", Cell(f, 1, 2))
                              Assert.Equal("#9", Cell(f, 2, 1))
                              Assert.StartsWith("#2：", Cell(f, 2, 2))
-                         End Sub)
+                         End Sub, img)
     End Sub
 
     <Fact>
     Sub ResourcesListTheirSource()
         Dim img = LiveImage.Make()
         img.PutShort(Resource + ResourceSize * 2 + &H11, 2)
-        WithTool(img, 8, Sub(f)
+        LiveTests.WithTool(8, Sub(f)
                              Assert.StartsWith("#1：", Cell(f, 1, 2))
                              Assert.Equal("", Cell(f, 1, 6))
                              Assert.Equal("车站2", Cell(f, 2, 6))
-                         End Sub)
+                         End Sub, img)
     End Sub
 
     <Fact>
     Sub TerritoriesListAndEdit()
-        WithTool(LiveImage.Make(), 9, Sub(f)
+        LiveTests.WithTool(9, Sub(f)
                                           Assert.Equal("领土1", Cell(f, 1, 1))
                                           Assert.Equal("领土2", Cell(f, 2, 1))
                                           FixedTableTests.Pick(f, 2)
