@@ -19,9 +19,10 @@ Partial Class frmMain
             ' Clearing first leaves at most one editor per popup. Without it the shared controls
             ' from earlier clicks would stay in the menu.
             cms.Items.Clear()
-            ' Every branch in this block depends on 模式载入. The 经理奖励 and 产业链 lists further down are
+            ' Every branch in this block depends on 模式载入, but for the players list, whose setup-time
+            ' prototypes are edited while it is not set. The 经理奖励 and 产业链 lists further down are
             ' handled whether or not it is set.
-            If i基本.模式载入 Then
+            If i基本.模式载入 OrElse sender Is lvw玩家 Then
                 If sender Is lvw一般限制 Then
                     Select Case .SelectedCol
                         Case 2

@@ -78,6 +78,26 @@ Public Class GeneralTests
     End Sub
 
     <Fact>
+    Sub ScenarioSetupPlayersTakeAChairmanAsPrototype()
+        Dim img As New GameImage()
+        img.PutShort(&H560131 + &H23 + &H1E, 502) : img.Name(502, "李四")
+        img.Put(5773225, 2)
+        UI.Run(Sub()
+                   Dim f = AttachTests.StartWithGame()
+                   Using g = img.Run()
+                       Assert.True(AttachTests.Attached(f, "主菜单"))
+                       Page(f, 1)
+                       Assert.Equal(2, f.lvw玩家.Items.Count)
+                       Dim cbo = DirectCast(User.RightClick(f.lvw玩家, "1", 1), myToolStripComboBox)
+                       User.Edit(cbo, Sub() cbo.Value = 1)
+                       Assert.Equal(1, mWin32.ReadMemoryByte(5773238 + 4))
+                       Assert.Equal("李四", f.lvw玩家.Items("1").SubItems(1).Text)
+                   End Using
+                   Editor.Finish()
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub CampaignPageShowsResultsAndWritesTheDifficulty()
         Dim img As New GameImage()
         img.PutInt(&H5858D0, 1) : img.PutInt(&H58615C, 16)
