@@ -95,8 +95,12 @@ Friend Module Editor
     Sub Finish()
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
             If TypeOf f Is frmMain Then
-                Dim t = DirectCast(GetType(frmMain).GetField("_T", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), System.Windows.Forms.Timer)
-                If t IsNot Nothing Then t.Stop()
+                Dim field = Function(name As String) GetType(frmMain).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                DirectCast(field("_T"), System.Windows.Forms.Timer)?.Stop()
+                ' The popup editors belong to no form; disposed here, not by Mono's finalizer.
+                For Each host In {"_chk", "_cbo", "_num", "_txt"}
+                    DirectCast(field(host), IDisposable)?.Dispose()
+                Next
             End If
             f.Close()
         Next
