@@ -26,9 +26,6 @@ Friend Class GameImage
     Sub PutDouble(address As Integer, v As Double)
         Put(address, BitConverter.GetBytes(v))
     End Sub
-    Sub PutSingle(address As Integer, v As Single)
-        Put(address, BitConverter.GetBytes(v))
-    End Sub
     ''' <summary>GB2312 text ending in 0 at address.</summary>
     Sub PutText(address As Integer, s As String)
         Put(address, GB2312.GetBytes(s).Concat({CByte(0)}).ToArray())
